@@ -236,7 +236,7 @@ Public Class OBJFacebook
         ' previous size.
         Try
 
-            Dim padding As Integer = 5
+            m_padding = 5
 
             m_border = CInt(CStr(m_displayBox(3)))
 
@@ -496,8 +496,8 @@ Public Class OBJFacebook
     Public Overrides Sub CopyFrom(ByVal obj As KernelManageObject.CLMManageObject)
         Dim actualobj As OBJFacebook = CType(obj, OBJFacebook)
 
-        ' The JsonData reference is assigned, not cloned, so both objects hold the same settings.
-        m_content = actualobj.m_content
+        ' The settings are cloned through their JSON text, so editing one object leaves the other as it was.
+        m_content = JsonMapper.ToObject(JsonMapper.ToJson(actualobj.m_content))
         UpdateBmp()
     End Sub
 
@@ -611,16 +611,17 @@ Public Class OBJFacebook
 
     ''' <summary>
     ''' For example, "site\index.html" with object "obj1" and suffix "default" gives
-    ''' "site\images\index_obj1default.png". The images folder is created if needed.
+    ''' "site\images\index_obj1default.png", with the system's path separator. The images folder is
+    ''' created if needed.
     ''' </summary>
     Public Function ExportCreateFilename(ByVal suffix As String) As String
         Dim currentHTMLName As String = ""
         m_kernel.GetCurrentHTMLName(currentHTMLName)
 
         Dim fi As IO.FileInfo = New IO.FileInfo(currentHTMLName)
-        IO.Directory.CreateDirectory(fi.DirectoryName & "\images")
+        IO.Directory.CreateDirectory(IO.Path.Combine(fi.DirectoryName, "images"))
 
-        Return fi.DirectoryName & "\images\" & fi.Name.Substring(0, fi.Name.Length - fi.Extension.Length) & "_" & Me.m_objectwrp.objectname & suffix & ".png"
+        Return IO.Path.Combine(fi.DirectoryName, "images", fi.Name.Substring(0, fi.Name.Length - fi.Extension.Length) & "_" & Me.m_objectwrp.objectname & suffix & ".png")
     End Function
 
 
