@@ -6,11 +6,18 @@ Imports LMHypKernelWrp11
 ''' <summary>Does the host's part for the tests: a kernel, a wrapper and an initialised object.</summary>
 Public MustInherit Class HostTestBase
     Protected Shared ReadOnly Placeholder As Integer = Color.FromArgb(216, 223, 234).ToArgb()
-    Protected ReadOnly Kernel As New CLMKernel()
+    ' The host has one kernel for its whole run, and the options tab keeps the one it was made with.
+    Protected Shared ReadOnly Kernel As New CLMKernel()
     Protected ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
 
     Protected Sub New()
         IO.Directory.CreateDirectory(Folder)
+        Kernel.ApplicationLanguage = "en-US"
+        Kernel.Page.WebResLang = "en"
+        Kernel.UndoPushed.Clear()
+        Kernel.SizeChanges.Clear()
+        Kernel.UndoClosed = 0
+        Kernel.Modified = 0
         Kernel.CurrentHTMLName = IO.Path.Combine(Folder, "index.html")
     End Sub
 
