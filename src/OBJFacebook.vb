@@ -260,7 +260,9 @@ Public Class OBJFacebook
     End Sub
 
     Public Overrides Sub Draw(ByVal graf As System.Drawing.Graphics, ByVal xi As Integer, ByVal yi As Integer, ByVal wi As Integer, ByVal hi As Integer)
-        graf.FillRectangle(New SolidBrush(Color.FromArgb(150, 255, 255, 255)), xi, yi, wi, hi)
+        Using veil As New SolidBrush(Color.FromArgb(150, 255, 255, 255))
+            graf.FillRectangle(veil, xi, yi, wi, hi)
+        End Using
         ' Buttons are drawn at the image's own size. Only the comments box image is stretched to
         ' the frame.
         If Not IsCommentBoxType() Then
@@ -348,7 +350,7 @@ Public Class OBJFacebook
             Dim layout As String = m_content("likebuttontype").ToString
 
 
-            strOut = strOut & "<iframe src=""https://www.facebook.com/plugins/like.php?locale=" & lang & "&amp;href=" & url & "&amp;width&amp;layout=" & layout & "&amp;action=like&amp;show_faces=false&amp;share=" & share & """ scrolling=""no"" frameborder=""0"" style=""border:none; overflow:hidden; height:100%;"" allowTransparency=""true""></iframe>"
+            strOut = strOut & "<iframe src=""https://www.facebook.com/plugins/like.php?locale=" & lang & "&amp;href=" & Uri.EscapeDataString(url) & "&amp;width&amp;layout=" & layout & "&amp;action=like&amp;show_faces=false&amp;share=" & share & """ scrolling=""no"" frameborder=""0"" style=""border:none; overflow:hidden; height:100%;"" allowTransparency=""true""></iframe>"
 
         ElseIf IsRecommendButtonType() Then
 
@@ -360,7 +362,7 @@ Public Class OBJFacebook
             If m_content("recommendbuttonfriendface").ToString = "1" Then friendface = "true"
             Dim layout As String = m_content("recommendbuttontype").ToString
 
-            strOut = strOut & "<iframe src=""https://www.facebook.com/plugins/like.php?locale=" & lang & "&amp;href=" & url & "&amp;width&amp;layout=" & layout & "&amp;action=recommend&amp;show_faces=" & friendface & "&amp;share=" & share & """ scrolling=""no"" frameborder=""0"" style=""border:none; overflow:hidden; height:100%;"" allowTransparency=""true""></iframe>"
+            strOut = strOut & "<iframe src=""https://www.facebook.com/plugins/like.php?locale=" & lang & "&amp;href=" & Uri.EscapeDataString(url) & "&amp;width&amp;layout=" & layout & "&amp;action=recommend&amp;show_faces=" & friendface & "&amp;share=" & share & """ scrolling=""no"" frameborder=""0"" style=""border:none; overflow:hidden; height:100%;"" allowTransparency=""true""></iframe>"
 
         ElseIf IsCommentBoxType() Then
 
@@ -414,8 +416,8 @@ Public Class OBJFacebook
                 ' A page opened from disk has a file: address, so the default URL replaces it.
                 code = code & "if(location.protocol == ""file:"") url = '" & url & "';"
                 ' Relies on the exported src containing "href=" with nothing after it, so the URL
-                ' is inserted right after that text.
-                code = code & "var src = $('#" & userid & " iframe').attr('src'); src = src.replace('href=', 'href='+url); $('#" & userid & " iframe').attr('src',src);"
+                ' is encoded and inserted right after that text.
+                code = code & "var src = $('#" & userid & " iframe').attr('src'); src = src.replace('href=', 'href='+encodeURIComponent(url)); $('#" & userid & " iframe').attr('src',src);"
                 code = code & "});"
 
             End If
@@ -427,7 +429,7 @@ Public Class OBJFacebook
                 code = code & "var url = '" & url & "';"
                 If m_content("recommendthispage").ToString = "1" Then code = code & "url = location.href;"
                 code = code & "if(location.protocol == ""file:"") url = '" & url & "';"
-                code = code & "var src = $('#" & userid & " iframe').attr('src'); src = src.replace('href=', 'href='+url); $('#" & userid & " iframe').attr('src',src);"
+                code = code & "var src = $('#" & userid & " iframe').attr('src'); src = src.replace('href=', 'href='+encodeURIComponent(url)); $('#" & userid & " iframe').attr('src',src);"
                 code = code & "});"
 
             End If
@@ -543,6 +545,9 @@ Public Class OBJFacebook
             If backtrans Then GRS.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
 
             SI.Save(SingleName, ImageFormat.Png)
+            GraphicsBrush.Dispose()
+            GRS.Dispose()
+            SI.Dispose()
         End If
 
         Return SingleName
@@ -632,7 +637,7 @@ Public Class OBJFacebook
         m_kernel.FindColorInPalette(color, transparent, rr, gg, bb, aa, -1)
         Dim c As Integer = transparent * 255
         Dim backtrans As Boolean = False
-        If transparent < 255 Then backtrans = True
+        If c < 255 Then backtrans = True
         fileImage = ExportDrawToFile(backtrans, color)
         Return fileImage
     End Function

@@ -259,7 +259,7 @@ Public Class TabFacebook : Inherits System.Windows.Forms.UserControl
     End Sub
 
     Private Sub LikeButtonSel_CheckedChanged(sender As Object, e As EventArgs) Handles LikeButtonSel.CheckedChanged
-        If Not Me.m_blnInitDone Then
+        If Not Me.m_blnInitDone OrElse Not Me.LikeButtonSel.Checked Then
             Return
         End If
         ' Undo is recorded before the type changes. The tab visibility is then re-read from the
@@ -271,7 +271,7 @@ Public Class TabFacebook : Inherits System.Windows.Forms.UserControl
     End Sub
 
     Private Sub RecommendRadioButton_CheckedChanged(sender As Object, e As EventArgs) Handles RecommendButtonSel.CheckedChanged
-        If Not Me.m_blnInitDone Then
+        If Not Me.m_blnInitDone OrElse Not Me.RecommendButtonSel.Checked Then
             Return
         End If
         Me.MemorizeUndo()
@@ -291,7 +291,7 @@ Public Class TabFacebook : Inherits System.Windows.Forms.UserControl
     End Sub
 
     Private Sub CommentBoxSel_CheckedChanged(sender As Object, e As EventArgs) Handles CommentBoxSel.CheckedChanged
-        If Not Me.m_blnInitDone Then
+        If Not Me.m_blnInitDone OrElse Not Me.CommentBoxSel.Checked Then
             Return
         End If
         Me.MemorizeUndo()

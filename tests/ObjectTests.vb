@@ -120,14 +120,17 @@ Public Class ObjectTests
         Assert.Contains("&amp;href=&amp;width&amp;layout=standard&amp;action=like&amp;show_faces=false&amp;share=true""", html())
         obj.ChangeLikeThisPage(False)
         obj.m_content("likebuttonshare") = "0"
-        Assert.Contains("href=https://www.dalsatix.com&amp;width&amp;layout=standard&amp;action=like&amp;show_faces=false&amp;share=false""", html())
+        Assert.Contains("href=https%3A%2F%2Fwww.dalsatix.com&amp;width&amp;layout=standard&amp;action=like&amp;show_faces=false&amp;share=false""", html())
+        ' A URL with its own query string stays one parameter.
+        obj.m_content("likethisurl") = "https://example.org/shop?item=42&color=red"
+        Assert.Contains("&amp;href=https%3A%2F%2Fexample.org%2Fshop%3Fitem%3D42%26color%3Dred&amp;width", html())
 
         obj.ChangeTypeToRocommendButton()
         obj.ChangeRecommendThisPage(False)
-        obj.m_content("recommendthisurl") = "https://example.org/"
+        obj.m_content("recommendthisurl") = "https://example.org/?a=1&b=2"
         obj.m_content("recommendbuttontype") = "box_count"
         obj.m_content("recommendbuttonfriendface") = "1"
-        Assert.Contains("href=https://example.org/&amp;width&amp;layout=box_count&amp;action=recommend&amp;show_faces=true&amp;share=true""", html())
+        Assert.Contains("href=https%3A%2F%2Fexample.org%2F%3Fa%3D1%26b%3D2&amp;width&amp;layout=box_count&amp;action=recommend&amp;show_faces=true&amp;share=true""", html())
 
         obj.ChangeTypeToCommentBox()
         obj.UpdateBmp()
@@ -143,7 +146,7 @@ Public Class ObjectTests
         Dim script As Func(Of String) = Function() Written(Sub(fio) obj.ExportToDHTML(fio, "fb1", ""))
         Const Loader As String = "connect.facebook.net/en_US/sdk.js"
         Assert.Contains("url = location.href;", script())
-        Assert.Contains("$('#fb1 iframe').attr('src',src);", script())
+        Assert.Contains("src = src.replace('href=', 'href='+encodeURIComponent(url)); $('#fb1 iframe').attr('src',src);", script())
         Assert.Contains(Loader, script())
 
         obj.ChangeLikeThisPage(False)
@@ -153,6 +156,7 @@ Public Class ObjectTests
 
         obj.ChangeTypeToRocommendButton()
         Assert.Contains("url = location.href;", script())
+        Assert.Contains("'href='+encodeURIComponent(url)", script())
         obj.ChangeRecommendThisPage(False)
         Assert.DoesNotContain("var url", script())
 
