@@ -674,7 +674,7 @@ Public Class OBJFacebook
     ''' saved as "likebutton" and a like button as "recommendbutton". Saved files depend on these
     ''' exact strings.
     ''' </summary>
-    Public Function ChangeTypeToRocommendButton() As Boolean
+    Public Function ChangeTypeToRecommendButton() As Boolean
         m_content("type") = CType(FacebookRecommendButtonType, JsonData)
     End Function
 

@@ -275,7 +275,7 @@ Public Class TabFacebook : Inherits System.Windows.Forms.UserControl
             Return
         End If
         Me.MemorizeUndo()
-        Me.m_facebook.ChangeTypeToRocommendButton()
+        Me.m_facebook.ChangeTypeToRecommendButton()
         Me.EnsureCorrectTab()
         Me.UpdateObject()
     End Sub

@@ -45,7 +45,7 @@ Public Class ObjectTests
         obj.UpdateBmp()
         Assert.Equal(New Size(55 + 10, 65 + 10), New Size(obj.m_objectwrp.w, obj.m_objectwrp.h))
 
-        obj.ChangeTypeToRocommendButton()
+        obj.ChangeTypeToRecommendButton()
         obj.m_content("recommendbuttontype") = "button"
         obj.m_displayBox(3) = "2"
         obj.UpdateBmp()
@@ -125,7 +125,7 @@ Public Class ObjectTests
         obj.m_content("likethisurl") = "https://example.org/shop?item=42&color=red"
         Assert.Contains("&amp;href=https%3A%2F%2Fexample.org%2Fshop%3Fitem%3D42%26color%3Dred&amp;width", html())
 
-        obj.ChangeTypeToRocommendButton()
+        obj.ChangeTypeToRecommendButton()
         obj.ChangeRecommendThisPage(False)
         obj.m_content("recommendthisurl") = "https://example.org/?a=1&b=2"
         obj.m_content("recommendbuttontype") = "box_count"
@@ -154,7 +154,7 @@ Public Class ObjectTests
         obj.m_content("likethisurl") = ""
         Assert.Contains("var url = 'https://www.dalsatix.com';if(location.protocol", script())
 
-        obj.ChangeTypeToRocommendButton()
+        obj.ChangeTypeToRecommendButton()
         Assert.Contains("url = location.href;", script())
         Assert.Contains("'href='+encodeURIComponent(url)", script())
         obj.ChangeRecommendThisPage(False)

@@ -139,7 +139,7 @@ Public Class TabTests
     <Fact>
     Public Sub ASecondObjectGetsTheSameTabShowingItsOwnSettings()
         Dim first As OBJFacebook = NewObject("first"), second As OBJFacebook = NewObject("second")
-        second.ChangeTypeToRocommendButton()
+        second.ChangeTypeToRecommendButton()
         second.ChangeRecommendThisPage(False)
         Dim tab As TabFacebook = Open(first)
         Assert.Same(tab, Open(second))
