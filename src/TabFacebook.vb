@@ -270,7 +270,7 @@ Public Class TabFacebook : Inherits System.Windows.Forms.UserControl
         Me.UpdateObject()
     End Sub
 
-    Private Sub RecommendRadioButton_CheckedChanged(sender As Object, e As EventArgs) Handles RecommendButtonSel.CheckedChanged
+    Private Sub RecommendButtonSel_CheckedChanged(sender As Object, e As EventArgs) Handles RecommendButtonSel.CheckedChanged
         If Not Me.m_blnInitDone OrElse Not Me.RecommendButtonSel.Checked Then
             Return
         End If
@@ -386,7 +386,7 @@ Public Class TabFacebook : Inherits System.Windows.Forms.UserControl
 #End Region
 
 #Region "recommendbutton"
-    Private Sub FacebookRecommendBtnTxt_Leave(sender As Object, e As EventArgs) Handles RecommendURLTextBox.Leave
+    Private Sub RecommendURLTextBox_Leave(sender As Object, e As EventArgs) Handles RecommendURLTextBox.Leave
         If Not Me.m_blnInitDone Then
             Return
         End If
@@ -395,7 +395,7 @@ Public Class TabFacebook : Inherits System.Windows.Forms.UserControl
         Me.EnsureCheckboxText()
     End Sub
 
-    Private Sub RecommendCurrentPageCheckbox_CheckedChanged(sender As Object, e As EventArgs) Handles RecommendThisPageCheckbox.CheckedChanged
+    Private Sub RecommendThisPageCheckbox_CheckedChanged(sender As Object, e As EventArgs) Handles RecommendThisPageCheckbox.CheckedChanged
         If Not Me.m_blnInitDone Then
             Return
         End If
@@ -428,7 +428,7 @@ Public Class TabFacebook : Inherits System.Windows.Forms.UserControl
 
 #Region "recommendbutton"
 
-    Private Sub IncludeShareButtonCheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles RecommendShareButtonCheckBox.CheckedChanged
+    Private Sub RecommendShareButtonCheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles RecommendShareButtonCheckBox.CheckedChanged
         If Not Me.m_blnInitDone Then
             Return
         End If
@@ -441,7 +441,7 @@ Public Class TabFacebook : Inherits System.Windows.Forms.UserControl
         Me.UpdateObject()
     End Sub
 
-    Private Sub ShowFriendsFacesCheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles RecommendShowFriendsFacesCheckBox.CheckedChanged
+    Private Sub RecommendShowFriendsFacesCheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles RecommendShowFriendsFacesCheckBox.CheckedChanged
         If Not Me.m_blnInitDone Then
             Return
         End If
