@@ -219,25 +219,20 @@ Public Class TabFacebook : Inherits System.Windows.Forms.UserControl
         ' displayBox shares its array with m_facebook after getSocialObjects, so this write also
         ' changes the object's array.
         displayBox(0) = CStr(displaycbo.SelectedItem)
-        If Not m_blnInitDone Then Return
         UpdateObject()
     End Sub
 
     Private Sub borderwidthnud_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        If Not m_blnInitDone Then Return
-
         If Not m_blnInitDone Then Return
         UpdateObject()
     End Sub
 
     Private Sub bgccbo_SettingChanged()
         If Not m_blnInitDone Then Return
-        If Not m_blnInitDone Then Return
         UpdateObject()
     End Sub
 
     Private Sub borderccbo_SettingChanged()
-        If Not m_blnInitDone Then Return
         If Not m_blnInitDone Then Return
         UpdateObject()
     End Sub
@@ -423,10 +418,6 @@ Public Class TabFacebook : Inherits System.Windows.Forms.UserControl
         End Select
         Me.UpdateObject()
     End Sub
-
-#End Region
-
-#Region "recommendbutton"
 
     Private Sub RecommendShareButtonCheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles RecommendShareButtonCheckBox.CheckedChanged
         If Not Me.m_blnInitDone Then
