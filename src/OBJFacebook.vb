@@ -114,18 +114,18 @@ Public Class OBJFacebook
         ' below is read later with no presence check.
         m_content = New JsonData
         ChangeTypeToLikeButton() 'The default
-        m_content("likethispage") = CType("1", JsonData)
-        m_content("likebuttontype") = CType(FacebookLikeButtonTypeStandard, JsonData)
-        m_content("likebuttonshare") = CType("1", JsonData)
-        m_content("likethisurl") = CType("https://www.dalsatix.com", JsonData)
-        m_content("recommendthispage") = CType("1", JsonData)
-        m_content("recommendthisurl") = CType("https://www.dalsatix.com", JsonData)
-        m_content("recommendbuttontype") = CType(FacebookLikeButtonTypeStandard, JsonData)
-        m_content("recommendbuttonshare") = CType("1", JsonData)
-        m_content("recommendbuttonfriendface") = CType("0", JsonData)
-        m_content("commentthisurl") = CType("https://www.dalsatix.com", JsonData)
-        m_content("commentthispage") = CType("1", JsonData)
-        m_content("commentnumber") = CType("5", JsonData)
+        m_content("likethispage") = "1"
+        m_content("likebuttontype") = FacebookLikeButtonTypeStandard
+        m_content("likebuttonshare") = "1"
+        m_content("likethisurl") = "https://www.dalsatix.com"
+        m_content("recommendthispage") = "1"
+        m_content("recommendthisurl") = "https://www.dalsatix.com"
+        m_content("recommendbuttontype") = FacebookLikeButtonTypeStandard
+        m_content("recommendbuttonshare") = "1"
+        m_content("recommendbuttonfriendface") = "0"
+        m_content("commentthisurl") = "https://www.dalsatix.com"
+        m_content("commentthispage") = "1"
+        m_content("commentnumber") = "5"
         ' ---
 
         UpdateBmp()
@@ -238,7 +238,7 @@ Public Class OBJFacebook
 
             m_padding = 5
 
-            m_border = CInt(CStr(m_displayBox(3)))
+            m_border = CInt(m_displayBox(3))
 
             m_width = m_bmpDraw.Width
             m_height = m_bmpDraw.Height
@@ -286,11 +286,10 @@ Public Class OBJFacebook
         Dim border As String = ""
 
         Dim bg As String = "background:blue;"
-        Dim [shadows] As String = ""
 
         ' A border rule is written only for a width above 0.
-        If CInt(CStr(m_displayBox(3))) > 0 Then
-            m_kernel.FindColorInPalette(CStr(m_displayBox(2)), aa, rr, gg, bb, transparent, -1)
+        If CInt(m_displayBox(3)) > 0 Then
+            m_kernel.FindColorInPalette(m_displayBox(2), aa, rr, gg, bb, transparent, -1)
             border = "border:solid " & m_displayBox(3) & "px; border-color:rgb( " & rr & "," & gg & "," & bb & ") ;"
         End If
 
@@ -298,7 +297,7 @@ Public Class OBJFacebook
         Dim rfileCSSFile As String
         rfileCSSFile = CStr(m_kernel.FileToRelatifPathWeb(fileCSSFile))
 
-        m_kernel.FindColorInPalette(CStr(m_displayBox(1)), aa, rr, gg, bb, transparent, -1)
+        m_kernel.FindColorInPalette(m_displayBox(1), aa, rr, gg, bb, transparent, -1)
         bg = "background:url( " & rfileCSSFile & ");" & "background-repeat:no-repeat;"
 
         ' The base rules are written before this object's own rules for the same id.
@@ -509,8 +508,8 @@ Public Class OBJFacebook
         Dim SI As Bitmap
         Dim GRS As Graphics
         Dim GraphicsBrush As Brush
-        Dim color1 As Color = New Color
-        Dim color2 As Color = New Color
+        Dim color1 As Color
+        Dim color2 As Color
         Dim aa, rr, gg, bb, transparent As Integer
         Dim nWidth As Integer
         Dim nHeight As Integer
@@ -528,18 +527,18 @@ Public Class OBJFacebook
             SingleName = ExportCreateFilename(affFilename)
 
             GRS = Graphics.FromImage(SI)
-            Dim tmp As Double
-            m_kernel.FindColorInPalette(CStr(m_displayBox(1)), tmp, rr, gg, bb, transparent, -1)
+            Dim alpha As Double
+            m_kernel.FindColorInPalette(m_displayBox(1), alpha, rr, gg, bb, transparent, -1)
             ' The palette gives alpha as a fraction, so it is scaled to 0–255. For example, 0.5
             ' gives 128.
-            aa = tmp * 255
-            color1 = color1.FromArgb(aa, rr, gg, bb)
+            aa = alpha * 255
+            color1 = Color.FromArgb(aa, rr, gg, bb)
 
-            m_kernel.FindColorInPalette(CStr(m_displayBox(4)), tmp, rr, gg, bb, transparent, -1)
-            aa = tmp * 255
-            color2 = color2.FromArgb(aa, rr, gg, bb)
+            m_kernel.FindColorInPalette(m_displayBox(4), alpha, rr, gg, bb, transparent, -1)
+            aa = alpha * 255
+            color2 = Color.FromArgb(aa, rr, gg, bb)
 
-            GraphicsBrush = GetBrush(CInt(CStr(m_displayBox(5))), color1, color2, 0, 0, m_width + 20, m_height + 20)
+            GraphicsBrush = GetBrush(CInt(m_displayBox(5)), color1, color2, 0, 0, m_width + 20, m_height + 20)
             GRS.FillRectangle(GraphicsBrush, 0, 0, m_width + 20, m_height + 20)
 
             If backtrans Then GRS.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -631,15 +630,13 @@ Public Class OBJFacebook
 
 
     Public Function Export2DImageToFile(ByVal color As String) As String
-        Dim fileImage As String = ""
-        Dim transparent As Double
-        Dim aa, rr, gg, bb As Integer
-        m_kernel.FindColorInPalette(color, transparent, rr, gg, bb, aa, -1)
-        Dim c As Integer = transparent * 255
+        Dim alpha As Double
+        Dim transparent, rr, gg, bb As Integer
+        m_kernel.FindColorInPalette(color, alpha, rr, gg, bb, transparent, -1)
+        Dim c As Integer = alpha * 255
         Dim backtrans As Boolean = False
         If c < 255 Then backtrans = True
-        fileImage = ExportDrawToFile(backtrans, color)
-        Return fileImage
+        Return ExportDrawToFile(backtrans, color)
     End Function
 
 
@@ -675,22 +672,22 @@ Public Class OBJFacebook
     ''' exact strings.
     ''' </summary>
     Public Function ChangeTypeToRecommendButton() As Boolean
-        m_content("type") = CType(FacebookRecommendButtonType, JsonData)
+        m_content("type") = FacebookRecommendButtonType
     End Function
 
 
     Public Function ChangeTypeToLikeButton() As Boolean
-        m_content("type") = CType(FacebookLikeButtonType, JsonData)
+        m_content("type") = FacebookLikeButtonType
     End Function
 
 
     Public Function ChangeTypeToLikeBox() As Boolean
-        m_content("type") = CType(FacebookLikeBoxType, JsonData)
+        m_content("type") = FacebookLikeBoxType
     End Function
 
 
     Public Function ChangeTypeToCommentBox() As Boolean
-        m_content("type") = CType(FacebookCommentBoxType, JsonData)
+        m_content("type") = FacebookCommentBoxType
     End Function
 
 
@@ -731,27 +728,27 @@ Public Class OBJFacebook
 
     Public Function ChangeLikeThisPage(ByVal val As Boolean) As Boolean
         If val = True Then
-            m_content("likethispage") = CType("1", JsonData)
+            m_content("likethispage") = "1"
         Else
-            m_content("likethispage") = CType("0", JsonData)
+            m_content("likethispage") = "0"
         End If
     End Function
 
 
     Public Function ChangeRecommendThisPage(ByVal val As Boolean) As Boolean
         If val = True Then
-            m_content("recommendthispage") = CType("1", JsonData)
+            m_content("recommendthispage") = "1"
         Else
-            m_content("recommendthispage") = CType("0", JsonData)
+            m_content("recommendthispage") = "0"
         End If
     End Function
 
 
     Public Function ChangeCommentThisPage(ByVal val As Boolean) As Boolean
         If val = True Then
-            m_content("commentthispage") = CType("1", JsonData)
+            m_content("commentthispage") = "1"
         Else
-            m_content("commentthispage") = CType("0", JsonData)
+            m_content("commentthispage") = "0"
         End If
     End Function
 End Class
