@@ -105,26 +105,26 @@ Public Class TabFacebook : Inherits System.Windows.Forms.UserControl
         Dim LikeButtonLayoutString As String = Me.m_facebook.m_content("likebuttontype").ToString()
         ' An unrecognised layout string leaves the current selection unchanged.
         Select Case LikeButtonLayoutString
-            Case "standard"
+            Case OBJFacebook.FacebookLikeButtonTypeStandard
                 Me.FacebookLikeBtnTypeCombo.SelectedIndex = 0
-            Case "box_count"
+            Case OBJFacebook.FacebookLikeButtonTypeBoxCount
                 Me.FacebookLikeBtnTypeCombo.SelectedIndex = 1
-            Case "button_count"
+            Case OBJFacebook.FacebookLikeButtonTypeButtonCount
                 Me.FacebookLikeBtnTypeCombo.SelectedIndex = 2
-            Case "button"
+            Case OBJFacebook.FacebookLikeButtonTypeButton
                 Me.FacebookLikeBtnTypeCombo.SelectedIndex = 3
         End Select
 
         'recommendbutton layout
         Dim recommendButtonType As String = Me.m_facebook.m_content("recommendbuttontype").ToString()
         Select Case recommendButtonType
-            Case "standard"
+            Case OBJFacebook.FacebookLikeButtonTypeStandard
                 Me.RecommendTypeComboBox.SelectedIndex = 0
-            Case "box_count"
+            Case OBJFacebook.FacebookLikeButtonTypeBoxCount
                 Me.RecommendTypeComboBox.SelectedIndex = 1
-            Case "button_count"
+            Case OBJFacebook.FacebookLikeButtonTypeButtonCount
                 Me.RecommendTypeComboBox.SelectedIndex = 2
-            Case "button"
+            Case OBJFacebook.FacebookLikeButtonTypeButton
                 Me.RecommendTypeComboBox.SelectedIndex = 3
         End Select
 
@@ -344,13 +344,13 @@ Public Class TabFacebook : Inherits System.Windows.Forms.UserControl
         ' An index outside 0..3, such as -1 for no selection, leaves likebuttontype as it was.
         Select Case Me.FacebookLikeBtnTypeCombo.SelectedIndex
             Case 0
-                Me.m_facebook.m_content("likebuttontype") = "standard"
+                Me.m_facebook.m_content("likebuttontype") = OBJFacebook.FacebookLikeButtonTypeStandard
             Case 1
-                Me.m_facebook.m_content("likebuttontype") = "box_count"
+                Me.m_facebook.m_content("likebuttontype") = OBJFacebook.FacebookLikeButtonTypeBoxCount
             Case 2
-                Me.m_facebook.m_content("likebuttontype") = "button_count"
+                Me.m_facebook.m_content("likebuttontype") = OBJFacebook.FacebookLikeButtonTypeButtonCount
             Case 3
-                Me.m_facebook.m_content("likebuttontype") = "button"
+                Me.m_facebook.m_content("likebuttontype") = OBJFacebook.FacebookLikeButtonTypeButton
         End Select
         Me.UpdateObject()
     End Sub
@@ -408,13 +408,13 @@ Public Class TabFacebook : Inherits System.Windows.Forms.UserControl
         ' type.
         Select Case Me.RecommendTypeComboBox.SelectedIndex
             Case 0
-                Me.m_facebook.m_content("recommendbuttontype") = "standard"
+                Me.m_facebook.m_content("recommendbuttontype") = OBJFacebook.FacebookLikeButtonTypeStandard
             Case 1
-                Me.m_facebook.m_content("recommendbuttontype") = "box_count"
+                Me.m_facebook.m_content("recommendbuttontype") = OBJFacebook.FacebookLikeButtonTypeBoxCount
             Case 2
-                Me.m_facebook.m_content("recommendbuttontype") = "button_count"
+                Me.m_facebook.m_content("recommendbuttontype") = OBJFacebook.FacebookLikeButtonTypeButtonCount
             Case 3
-                Me.m_facebook.m_content("recommendbuttontype") = "button"
+                Me.m_facebook.m_content("recommendbuttontype") = OBJFacebook.FacebookLikeButtonTypeButton
         End Select
         Me.UpdateObject()
     End Sub
