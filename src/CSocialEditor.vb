@@ -30,28 +30,28 @@ Public Class CSocialEditor
 
 		Dim edit_srv As Windows.Forms.Design.IWindowsFormsEditorService = _
 			CType(provider.GetService(GetType(Windows.Forms.Design.IWindowsFormsEditorService)), System.Windows.Forms.Design.IWindowsFormsEditorService)
-		Dim name_srv As LMWebCreatorKernelRes11.UCStringEditor = New LMWebCreatorKernelRes11.UCStringEditor(prpObject.m_kernel) With {.EditText = setting, .m_service = edit_srv}
+		Dim code_editor As LMWebCreatorKernelRes11.UCStringEditor = New LMWebCreatorKernelRes11.UCStringEditor(prpObject.m_kernel) With {.EditText = setting, .m_service = edit_srv}
 		Dim pidp As New LMWebCreatorKernelRes11.PositionDlgInPropertygrid()
-		pidp.Position(prpObject.m_propertygrid, name_srv)
+		pidp.Position(prpObject.m_propertygrid, code_editor)
 
-		edit_srv.ShowDialog(name_srv)
-		If name_srv.DialogResult = System.Windows.Forms.DialogResult.OK Then
+		edit_srv.ShowDialog(code_editor)
+		If code_editor.DialogResult = System.Windows.Forms.DialogResult.OK Then
 			If TypeOf context.Instance Is Array Then
 				Dim arrProperty As Array = CType(context.Instance, Array)
 				' Every selected object receives the same text.
 				For i As Integer = 0 To arrProperty.Length - 1
-					CType(arrProperty(i), SocialPropertyClass).Code = name_srv.EditText
+					CType(arrProperty(i), SocialPropertyClass).Code = code_editor.EditText
 				Next
 			Else
-				prpObject.Code = name_srv.EditText
+				prpObject.Code = code_editor.EditText
 			End If
 			' Only on OK is the undo step closed and the change reported; cancelling leaves
 			' every object untouched.
 			prpObject.m_kernel.UndoPropertyMarkEnd(True)
 			prpObject.m_kernel.ForceEventObjectModified()
 		End If
-		name_srv.Dispose()
-		name_srv = Nothing
+		code_editor.Dispose()
+		code_editor = Nothing
 		' Returns the unchanged value; the edited text reaches the objects only through the
 		' Code assignments above.
 		Return value
